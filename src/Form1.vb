@@ -72,6 +72,7 @@ Public Class Form1
         ' minimizes all windows.
         keybd_event(VK_LWIN, 0, 0, 0)
         keybd_event(Asc("M"), 0, 0, 0)
+        keybd_event(Asc("M"), 0, KEYEVENTF_KEYUP, 0)
         keybd_event(VK_LWIN, 0, KEYEVENTF_KEYUP, 0)
     End Sub
     Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
@@ -143,9 +144,8 @@ Public Class Form1
 
     Private Sub MozillaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MozillaToolStripMenuItem.Click
         rc = ShellExecute(0, "", "firefox.exe", "", "", 1)
-        ' ShellExecute signals failure with small return codes; any code up to 40 is treated as
-        ' not launched.
-        If rc <= 40 Then
+        ' ShellExecute signals failure with return codes up to 32; a larger code means it launched.
+        If rc <= 32 Then
             MsgBox("Mozilla firefox is not installed.")
         End If
 
