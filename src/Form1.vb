@@ -122,8 +122,7 @@ Public Class Form1
     End Sub
 
     Private Sub ControlPanelToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ControlPanelToolStripMenuItem.Click
-        ' Style 1 opens the window normally with focus.
-        rc = Shell("control.exe", 1)
+        rc = Shell("control.exe", AppWinStyle.NormalFocus)
     End Sub
 
     Private Sub DocumentsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DocumentsToolStripMenuItem.Click
@@ -164,7 +163,7 @@ Public Class Form1
             myNotes.Flush()
             myNotes.Close()
         End If
-        Shell("write.exe myNotes.rtf", 1)
+        Shell("write.exe myNotes.rtf", AppWinStyle.NormalFocus)
     End Sub
 #End Region
 
